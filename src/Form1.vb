@@ -1,0 +1,17 @@
+Public Class Form1
+
+    Private Sub btnPath_Click(sender As Object, e As EventArgs) Handles btnPath.Click
+        Dim dlg As New OpenFileDialog
+        If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtPath.Text = dlg.FileName
+        End If
+    End Sub
+
+    Private Sub btnZpracuj_Click(sender As Object, e As EventArgs) Handles btnZpracuj.Click
+        ' Only files ending in .in are taken, in sorted path order. GetFiles throws if the text is
+        ' not an existing folder.
+        For Each tiziin As String In From tisoubor As String In IO.Directory.GetFiles(txtPath.Text) Where tisoubor.EndsWith(".in") Order By tisoubor
+            Dim vstup As New Specifikace(tiziin)
+        Next
+    End Sub
+End Class
