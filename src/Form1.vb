@@ -3,7 +3,7 @@ Public Class Form1
     Private Sub btnPath_Click(sender As Object, e As EventArgs) Handles btnPath.Click
         Dim dlg As New OpenFileDialog
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            txtPath.Text = dlg.FileName
+            txtPath.Text = IO.Path.GetDirectoryName(dlg.FileName)
         End If
     End Sub
 

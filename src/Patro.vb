@@ -4,9 +4,10 @@ Public Class Patro
 
     Sub New(velikost As Size)
         Me.velikost = velikost
-        ' One list per unit of height, rows 0 to Height-1.
-        For i = 0 To velikost.Height - 1
-            plocha(i) = New List(Of Kostka)
+        ' One list per unit of width, columns 0 to Width-1, each with one empty cell per unit of height.
+        plocha = New List(Of List(Of Kostka))
+        For i = 0 To velikost.Width - 1
+            plocha.Add(New List(Of Kostka)(New Kostka(velikost.Height - 1) {}))
         Next
     End Sub
 End Class

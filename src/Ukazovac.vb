@@ -34,9 +34,9 @@ Public Class Ukazovac
 
         Dim prvky = From k As KostkaNaPatre In kostky Where k.patro = cislo
         For Each kostka As KostkaNaPatre In prvky
-            ' One unit is 10 pixels and position 1 maps to pixel 0, so a brick at (3, 2) sized 2×4
-            ' fills x 20, y 10, 20×40 pixels.
-            Dim r = New Rectangle((kostka.pozice.X - 1) * 10, (kostka.pozice.Y - 1) * 10, kostka.rozmer.Width * 10, kostka.rozmer.Height * 10)
+            ' One unit is 10 pixels and position 0 maps to pixel 0, so a brick at (3, 2) sized 2×4
+            ' fills x 30, y 20, 20×40 pixels.
+            Dim r = New Rectangle(kostka.pozice.X * 10, kostka.pozice.Y * 10, kostka.rozmer.Width * 10, kostka.rozmer.Height * 10)
             g.FillRectangle(New SolidBrush(kostka.barva), r)
             g.DrawRectangle(Pens.Black, r)
         Next
@@ -70,7 +70,7 @@ Public Class Ukazovac
                 ' floor 5 lands at y 0 and floor 2 at y 30.
                 r = New Rectangle(kostka.pozice.X * 10, (pocetPater - kostka.patro) * 10, kostka.rozmer.Width * 10, 10)
             Else
-                r = New Rectangle(kostka.pozice.X * 10, (pocetPater - kostka.patro) * 10, kostka.rozmer.Height * 10, 10)
+                r = New Rectangle(kostka.pozice.Y * 10, (pocetPater - kostka.patro) * 10, kostka.rozmer.Height * 10, 10)
             End If
 
             g.FillRectangle(New SolidBrush(kostka.barva), r)
@@ -106,6 +106,14 @@ Public Class Ukazovac
             Repaint()
         End Using
     End Sub
+    ''' <summary>
+    ''' Expects "x y type", as Specifikace.ParseFirstLine; only the size x by y is kept.
+    ''' </summary>
+    Sub ParseFirstLine(fl As String)
+        Dim FirstLine = fl.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+        velikost = New Size(FirstLine(0), FirstLine(1))
+    End Sub
+
     Sub createSummary()
         ' Bricks of any other colour are left out of every count.
         Dim colors = (From k As KostkaNaPatre In kostky Where k.barva = Color.Azure).Count

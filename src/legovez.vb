@@ -29,14 +29,17 @@ Public Class Specifikace
         CreateOutput(outfile)
         'nacti soubor
         Using stream As New IO.StreamReader(fileName)
-            ' Upper-cased so the type letter matches "P" in either case.
-            ParseFirstLine(stream.ReadLine.ToUpper)
+            ' Upper-cased so the type letter matches "P" in either case; the result file begins with it.
+            Dim prvniRadka = stream.ReadLine.ToUpper
+            ParseFirstLine(prvniRadka)
+            output.Write(prvniRadka & vbNewLine)
             ' Each later line is one brick kind; a blank line, such as a trailing one, throws in
             ' Kostka's constructor.
             While Not stream.EndOfStream
                 kostky.Add(New Kostka(stream.ReadLine))
             End While
             Postav()
+            output.Close()
         End Using
     End Sub
 
@@ -87,20 +90,22 @@ Public Class Specifikace
         Dim serazeneKostky = From k In kostky Order By k.Obsah()
         Dim stavebniPole = stavebniPlocha.plocha
 
-        For vzdalenostOdLinky = x To 0 Step -1
+        Dim vzdalenostOdLinky = x
+        Do While vzdalenostOdLinky > 0
             'zajistuje aby kostky nepresahly linku
-            serazeneKostky = From k In kostky Where k.rozmer.Width < vzdalenostOdLinky Order By k.Obsah()
+            serazeneKostky = From k In kostky Where k.rozmer.Width <= vzdalenostOdLinky Order By k.Obsah()
             'projde serazeny seznam kostek od nejmenši
             Dim i As Integer = 0
             ' Past the end this is Nothing, and the next member access throws, which Postav
             ' catches.
             Dim vybranaKostka = serazeneKostky.ElementAtOrDefault(i)
-            While (vybranaKostka.rozmer.Width > vzdalenostOdLinky) And (vybranaKostka.pocet = 0)
+            While (vybranaKostka.rozmer.Width > vzdalenostOdLinky) Or (vybranaKostka.pocet = 0)
                 i = i + 1
                 vybranaKostka = serazeneKostky.ElementAtOrDefault(i)
             End While
-            vybranaKostka.PridejDoPole(stavebniPole, New Point(0, x - vzdalenostOdLinky))
-        Next
+            vybranaKostka.PridejDoPole(stavebniPole, New Point(x - vzdalenostOdLinky, 0))
+            vzdalenostOdLinky -= vybranaKostka.rozmer.Width
+        Loop
         Return stavebniPlocha
     End Function
 
@@ -139,8 +144,10 @@ Public Class Specifikace
         Dim pouzitelneKostky As New List(Of Kostka)
 
         For i = 0 To patro.plocha.Count - 1
-            For j = 0 To patro.plocha.Count - 1
-                If Not pouzitelneKostky.Contains(patro.plocha(i)(j)) Then
+            For j = 0 To patro.plocha(i).Count - 1
+                ' Each laid brick is written once, at its first cell; empty cells are passed over.
+                If patro.plocha(i)(j) IsNot Nothing AndAlso Not pouzitelneKostky.Contains(patro.plocha(i)(j)) Then
+                    pouzitelneKostky.Add(patro.plocha(i)(j))
                     ' No space between colour and size, e.g. "1 0 2 R2X4".
                     Dim radka = pocetUloznechyPater & " " & i & " " & j & " " & barvaNaString(patro.plocha(i)(j).barva) & rozmeryNaString(patro.plocha(i)(j).rozmer)
 
@@ -150,6 +157,7 @@ Public Class Specifikace
         Next
 
         output.Write(stav)
+        pocetUloznechyPater += 1
     End Sub
 
     ''' <summary>
@@ -220,10 +228,14 @@ Public Class Kostka
         Return rozmer.Width * rozmer.Height
     End Function
 
+    ''' <summary>
+    ''' Fills the brick's cells with one copy of the kind, so that two laid bricks can be told apart.
+    ''' </summary>
     Sub PridejDoPole(pole As List(Of List(Of Kostka)), pozice As Point)
-        For x = pozice.X To pozice.X + rozmer.Width
-            For y = pozice.Y To pozice.Y + rozmer.Height
-                pole(x)(y) = Me
+        Dim polozena = MemberwiseClone()
+        For x = pozice.X To pozice.X + rozmer.Width - 1
+            For y = pozice.Y To pozice.Y + rozmer.Height - 1
+                pole(x)(y) = polozena
             Next
         Next
         pocet = pocet - 1
@@ -236,6 +248,17 @@ Public Class KostkaNaPatre
     Public pocet As Integer
     Public patro As Integer
     Public pozice As Point
+
+    ''' <summary>
+    ''' One brick from a result line "floor x y colourWxH", e.g. "1 0 2 R2X4".
+    ''' </summary>
+    Public Sub New(filString As String)
+        Dim radek = filString.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+        patro = radek(0)
+        pozice = New Point(radek(1), radek(2))
+        barva = ParsujBarvu(radek(3))
+        rozmer = ParsujVeliost(radek(3).Substring(1))
+    End Sub
 
     Public Shared Function ParsujBarvu(barva As Char) As Color
         barva = barva.ToString.ToUpper
@@ -259,11 +282,11 @@ Public Class KostkaNaPatre
     End Function
 
     Function JsiNaLinceY(linka As Integer) As Boolean
-        Return (pozice.Y >= linka) And (pozice.Y + rozmer.Height - 2 <= linka)
+        Return (pozice.Y <= linka) And (pozice.Y + rozmer.Height >= linka)
     End Function
 
     Function JsiNaLinceX(linka As Integer) As Boolean
-        Return (pozice.X >= linka) And (pozice.X + rozmer.Width - 2 <= linka)
+        Return (pozice.X <= linka) And (pozice.X + rozmer.Width >= linka)
     End Function
 
 End Class
