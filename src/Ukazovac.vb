@@ -37,7 +37,9 @@ Public Class Ukazovac
             ' One unit is 10 pixels and position 0 maps to pixel 0, so a brick at (3, 2) sized 2×4
             ' fills x 30, y 20, 20×40 pixels.
             Dim r = New Rectangle(kostka.pozice.X * 10, kostka.pozice.Y * 10, kostka.rozmer.Width * 10, kostka.rozmer.Height * 10)
-            g.FillRectangle(New SolidBrush(kostka.barva), r)
+            Using stetec As New SolidBrush(kostka.barva)
+                g.FillRectangle(stetec, r)
+            End Using
             g.DrawRectangle(Pens.Black, r)
         Next
     End Sub
@@ -73,7 +75,9 @@ Public Class Ukazovac
                 r = New Rectangle(kostka.pozice.Y * 10, (pocetPater - kostka.patro) * 10, kostka.rozmer.Height * 10, 10)
             End If
 
-            g.FillRectangle(New SolidBrush(kostka.barva), r)
+            Using stetec As New SolidBrush(kostka.barva)
+                g.FillRectangle(stetec, r)
+            End Using
             g.DrawRectangle(Pens.Black, r)
         Next
     End Sub
@@ -95,9 +99,8 @@ Public Class Ukazovac
                 Dim k As New KostkaNaPatre(l)
                 kostky.Add(k)
             End While
-            ' The tower height is the highest floor number read. With no bricks, First throws, and
-            ' the status text, summary and floor limit keep their old values.
-            pocetPater = (From k As KostkaNaPatre In kostky Order By k.patro Descending).First.patro
+            ' The tower height is the highest floor number read; 0 when the file has no bricks.
+            pocetPater = (From k As KostkaNaPatre In kostky Order By k.patro Descending Select k.patro).FirstOrDefault
             ToolStripStatusLabel1.Text = "Velikost věže: " & velikost.Width & "×" & velikost.Height & "×" & pocetPater
             createSummary()
             ' Setting Maximum below the current value clamps the value, which raises ValueChanged

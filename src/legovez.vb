@@ -28,7 +28,9 @@ Public Class Specifikace
         outfile = outfile & "." & StartovniCislo
         CreateOutput(outfile)
         'nacti soubor
-        Using stream As New IO.StreamReader(fileName)
+        ' The result file is opened first, so it is closed, keeping what was written, even when
+        ' reading the task throws.
+        Using zapis As IO.StreamWriter = output, stream As New IO.StreamReader(fileName)
             ' Upper-cased so the type letter matches "P" in either case; the result file begins with it.
             Dim prvniRadka = stream.ReadLine.ToUpper
             ParseFirstLine(prvniRadka)
@@ -39,7 +41,6 @@ Public Class Specifikace
                 kostky.Add(New Kostka(stream.ReadLine))
             End While
             Postav()
-            output.Close()
         End Using
     End Sub
 

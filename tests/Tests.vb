@@ -22,13 +22,19 @@ Public Class Tests
 
     <Fact>
     Public Sub UkazovacLoadsResultFile()
-        Dim cesta = Path.Combine(Slozka({"r.73", "4 2 P", "1 0 0 Y1X2", "1 1 0 Y1X2", "2 0 0 B2X2"}), "r.73")
+        Dim cesta = Path.Combine(Slozka({"r.73", "4 2 P", "1 0 0 Y1X1", "1 0 1 Y1X1", "2 0 0 B2X2"}), "r.73")
         Using f As New Ukazovac
             f.Controls("txtPath").Text = cesta
             Klikni(f, "btnLoad")
             Assert.Equal("Velikost věže: 4×2×2", CType(f.Controls("lblSize"), StatusStrip).Items(0).Text)
             Assert.Equal("A:0 R:0 G:0 B:1 Y:2", f.Controls("lblSummary").Text.Replace(vbCrLf, " "))
             Assert.Equal(2D, CType(f.Controls("NumericUpDown1"), NumericUpDown).Maximum)
+            ' The first turn shows the left wall, laid out along y: the brick at (0, 1) fills x 10 to 20
+            ' of floor 1's row.
+            Dim obraz As New Bitmap(40, 30)
+            GetType(Ukazovac).GetField("g", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, Graphics.FromImage(obraz))
+            Klikni(f, "bthSide")
+            Assert.Equal(Color.Yellow.ToArgb, obraz.GetPixel(15, 15).ToArgb)
         End Using
     End Sub
 
@@ -59,7 +65,7 @@ Public Class Tests
 
     <Fact>
     Public Sub BuildingRules()
-        Dim cesta = Slozka({"c.in", "4 2 d", "G 1X1 30", "a 2X2 3"}, {"e.in", "3 1 PS", "B 2X1 5"})
+        Dim cesta = Slozka({"c.in", "4 2 d", "G 1X1 30", "a 2X2 3"}, {"e.in", "3 1 PS", "B 2X1 5"}, {"f.in", "4 2 P", "Y 1X2 2", "", "B 2X2 20"})
         ' Floors are numbered until fewer bricks are left than one floor's x·y: 33 bricks give 7 floors.
         Dim c As New Specifikace(Path.Combine(cesta, "c.in"))
         Dim radky = File.ReadAllLines(Path.Combine(cesta, "c.73"))
@@ -73,6 +79,9 @@ Public Class Tests
         Assert.Equal({"3 1 PS"}, File.ReadAllLines(Path.Combine(cesta, "e.73")))
         Assert.Equal(Typy.P, e.typ)
         Assert.True(e.sousedniKostkyNesmiBytStejne)
+        ' A task that fails while being read still leaves its result file closed, holding the first line.
+        Assert.Throws(Of IndexOutOfRangeException)(Function() New Specifikace(Path.Combine(cesta, "f.in")))
+        Assert.Equal({"4 2 P"}, File.ReadAllLines(Path.Combine(cesta, "f.73")))
     End Sub
 
     <Fact>
