@@ -32,7 +32,7 @@ Partial Class Ukazovac
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.lblSummary = New System.Windows.Forms.Label()
-        Me.bthSide = New System.Windows.Forms.Button()
+        Me.btnSide = New System.Windows.Forms.Button()
         Me.btnTop = New System.Windows.Forms.Button()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pcbThumbnail, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -124,14 +124,14 @@ Partial Class Ukazovac
         Me.lblSummary.Size = New System.Drawing.Size(0, 13)
         Me.lblSummary.TabIndex = 8
         '
-        'bthSide
+        'btnSide
         '
-        Me.bthSide.Location = New System.Drawing.Point(221, 67)
-        Me.bthSide.Name = "bthSide"
-        Me.bthSide.Size = New System.Drawing.Size(75, 23)
-        Me.bthSide.TabIndex = 9
-        Me.bthSide.Text = "Stěna/otoč"
-        Me.bthSide.UseVisualStyleBackColor = True
+        Me.btnSide.Location = New System.Drawing.Point(221, 67)
+        Me.btnSide.Name = "btnSide"
+        Me.btnSide.Size = New System.Drawing.Size(75, 23)
+        Me.btnSide.TabIndex = 9
+        Me.btnSide.Text = "Stěna/otoč"
+        Me.btnSide.UseVisualStyleBackColor = True
         '
         'btnTop
         '
@@ -148,7 +148,7 @@ Partial Class Ukazovac
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(312, 328)
         Me.Controls.Add(Me.btnTop)
-        Me.Controls.Add(Me.bthSide)
+        Me.Controls.Add(Me.btnSide)
         Me.Controls.Add(Me.lblSummary)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblSize)
@@ -178,6 +178,6 @@ Partial Class Ukazovac
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents lblSummary As System.Windows.Forms.Label
-    Friend WithEvents bthSide As System.Windows.Forms.Button
+    Friend WithEvents btnSide As System.Windows.Forms.Button
     Friend WithEvents btnTop As System.Windows.Forms.Button
 End Class

@@ -148,7 +148,7 @@ Public Class Ukazovac
         Repaint()
     End Sub
 
-    Private Sub bthSide_Click(sender As Object, e As EventArgs) Handles bthSide.Click
+    Private Sub btnSide_Click(sender As Object, e As EventArgs) Handles btnSide.Click
         ' The wall index cycles 0, 1, 2, 0, so the first click shows wall 1.
         kdeJsme += 1
         If kdeJsme = 3 Then

@@ -20,7 +20,7 @@ Public Class Specifikace
     ''' <summary>
     ''' Floor number written at the start of every result line; starts at 1.
     ''' </summary>
-    Private pocetUloznechyPater = 1
+    Private pocetUlozenychPater = 1
 
     Public Sub New(fileName As String)
         'vytvor vystupni soubor
@@ -150,7 +150,7 @@ Public Class Specifikace
                 If patro.plocha(i)(j) IsNot Nothing AndAlso Not pouzitelneKostky.Contains(patro.plocha(i)(j)) Then
                     pouzitelneKostky.Add(patro.plocha(i)(j))
                     ' No space between colour and size, e.g. "1 0 2 R2X4".
-                    Dim radka = pocetUloznechyPater & " " & i & " " & j & " " & barvaNaString(patro.plocha(i)(j).barva) & rozmeryNaString(patro.plocha(i)(j).rozmer)
+                    Dim radka = pocetUlozenychPater & " " & i & " " & j & " " & barvaNaString(patro.plocha(i)(j).barva) & rozmeryNaString(patro.plocha(i)(j).rozmer)
 
                     stav &= radka & vbNewLine
                 End If
@@ -158,7 +158,7 @@ Public Class Specifikace
         Next
 
         output.Write(stav)
-        pocetUloznechyPater += 1
+        pocetUlozenychPater += 1
     End Sub
 
     ''' <summary>
@@ -191,7 +191,7 @@ Public Class Kostka
     Public Sub New(filString As String)
         Dim radek = filString.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
         barva = ParsujBarvu(radek(0))
-        rozmer = ParsujVeliost(radek(1))
+        rozmer = ParsujVelikost(radek(1))
         pocet = radek(2)
     End Sub
 
@@ -217,9 +217,9 @@ Public Class Kostka
     ''' <summary>
     ''' Needs upper-case X, e.g. 2X4; KostkaNaPatre's version upper-cases first.
     ''' </summary>
-    Public Shared Function ParsujVeliost(velikost As String) As Size
+    Public Shared Function ParsujVelikost(velikost As String) As Size
         Dim rozmery = velikost.Split("X")
-        ParsujVeliost = New Size(rozmery(0), rozmery(1))
+        ParsujVelikost = New Size(rozmery(0), rozmery(1))
     End Function
 
     ''' <summary>
@@ -258,7 +258,7 @@ Public Class KostkaNaPatre
         patro = radek(0)
         pozice = New Point(radek(1), radek(2))
         barva = ParsujBarvu(radek(3))
-        rozmer = ParsujVeliost(radek(3).Substring(1))
+        rozmer = ParsujVelikost(radek(3).Substring(1))
     End Sub
 
     Public Shared Function ParsujBarvu(barva As Char) As Color
@@ -277,9 +277,9 @@ Public Class KostkaNaPatre
         End Select
     End Function
 
-    Public Shared Function ParsujVeliost(velikost As String) As Size
+    Public Shared Function ParsujVelikost(velikost As String) As Size
         Dim rozmery = velikost.ToUpper.Split("X")
-        ParsujVeliost = New Size(rozmery(0), rozmery(1))
+        ParsujVelikost = New Size(rozmery(0), rozmery(1))
     End Function
 
     Function JsiNaLinceY(linka As Integer) As Boolean

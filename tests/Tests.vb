@@ -33,7 +33,7 @@ Public Class Tests
             ' of floor 1's row.
             Dim obraz As New Bitmap(40, 30)
             GetType(Ukazovac).GetField("g", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, Graphics.FromImage(obraz))
-            Klikni(f, "bthSide")
+            Klikni(f, "btnSide")
             Assert.Equal(Color.Yellow.ToArgb, obraz.GetPixel(15, 15).ToArgb)
         End Using
     End Sub
