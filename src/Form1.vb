@@ -10,8 +10,8 @@ Public Class Form1
     Private Sub btnZpracuj_Click(sender As Object, e As EventArgs) Handles btnZpracuj.Click
         ' Only files ending in .in are taken, in sorted path order. GetFiles throws if the text is
         ' not an existing folder.
-        For Each tiziin As String In From tisoubor As String In IO.Directory.GetFiles(txtPath.Text) Where tisoubor.EndsWith(".in") Order By tisoubor
-            Dim vstup As New Specifikace(tiziin)
+        For Each zadani As String In From soubor As String In IO.Directory.GetFiles(txtPath.Text) Where soubor.EndsWith(".in") Order By soubor
+            Dim vstup As New Specifikace(zadani)
         Next
     End Sub
 End Class

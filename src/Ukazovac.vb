@@ -119,13 +119,13 @@ Public Class Ukazovac
 
     Sub createSummary()
         ' Bricks of any other colour are left out of every count.
-        Dim colors = (From k As KostkaNaPatre In kostky Where k.barva = Color.Azure).Count
+        Dim azs = (From k As KostkaNaPatre In kostky Where k.barva = Color.Azure).Count
         Dim rs = (From k As KostkaNaPatre In kostky Where k.barva = Color.Red).Count
         Dim gs = (From k As KostkaNaPatre In kostky Where k.barva = Color.Green).Count
         Dim bs = (From k As KostkaNaPatre In kostky Where k.barva = Color.Blue).Count
         Dim ys = (From k As KostkaNaPatre In kostky Where k.barva = Color.Yellow).Count
 
-        Dim txt = "A:" & colors & vbCrLf & "R:" & rs & vbCrLf & "G:" & gs & vbCrLf & "B:" & bs & vbCrLf & "Y:" & ys
+        Dim txt = "A:" & azs & vbCrLf & "R:" & rs & vbCrLf & "G:" & gs & vbCrLf & "B:" & bs & vbCrLf & "Y:" & ys
 
         lblSummary.Text = txt
 
