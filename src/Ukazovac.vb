@@ -63,7 +63,6 @@ Public Class Ukazovac
                 nazev = "H"
 
         End Select
-        Dim count As Integer = prvky.Count
 
         For Each kostka As KostkaNaPatre In prvky
             Dim r As Rectangle

@@ -84,8 +84,6 @@ Public Class Specifikace
     End Sub
 
     Public Function PostavPatro() As Patro
-        Dim vystup As Patro
-
         Dim stavebniPlocha As New Patro(New Size(x, y))
 
         Dim serazeneKostky = From k In kostky Order By k.Obsah()
